@@ -1,0 +1,115 @@
+Public Class Northwind
+    Private blnLoaded As Boolean
+
+    Private Sub bindingNavigatorSaveItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bindingNavigatorSaveItem.Click
+        If Me.Validate Then
+            ' EndEdit pushes pending edits from the bound controls into the rows, so Update sends
+            ' them to the database.
+            Me.CustomersBindingSource.EndEdit()
+            Me.CustomersTableAdapter.Update(Me.NorthwindDataSet.Customers)
+            Me.Order_DetailsBindingSource.EndEdit()
+            Me.Order_DetailsTableAdapter.Update(Me.NorthwindDataSet.Order_Details)
+            Me.OrdersBindingSource.EndEdit()
+            Me.OrdersTableAdapter.Update(Me.NorthwindDataSet.Orders)
+        Else
+            System.Windows.Forms.MessageBox.Show(Me, "Validation errors occurred.", "Save", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Warning)
+        End If
+    End Sub
+
+    Private Sub Northwind_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+            ' Employees and Products are filled first because the Salesperson and ProductName
+            ' combo columns look up their values there.
+            Me.EmployeesTableAdapter.Fill(Me.NorthwindDataSet.Employees)
+            Me.ProductsTableAdapter.Fill(Me.NorthwindDataSet.Products)
+            Me.Order_DetailsTableAdapter.FillByLast100Orders(Me.NorthwindDataSet.Order_Details)
+            Me.OrdersTableAdapter.FillLast100Orders(Me.NorthwindDataSet.Orders)
+            Me.CustomersTableAdapter.FillByLast100Orders(Me.NorthwindDataSet.Customers)
+
+            blnLoaded = True
+        Catch ex As System.Exception
+            Dim strError As String = "Error loading the Northwind form, which probably is the result of a problem connecting to the Northwind sample database. If you're using SQL Server 2005 Express, change the NorthwindConnectionString to '.\EXPRESS'."
+            MsgBox(strError, , "Northwind Form Load Error")
+        End Try
+    End Sub
+
+    Private Sub rbAsc_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbAsc.CheckedChanged
+        With Me.CustomersBindingSource
+            'Set the position at the beginning.
+            .Position = 0
+            'Set the sort order and sort.
+            If rbAsc.Checked Then
+                .Sort = "CustomerID ASC"
+            Else
+                .Sort = "CustomerID DESC"
+            End If
+        End With
+    End Sub
+
+    Private Sub btnFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFind.Click
+        With Me.CustomersBindingSource
+            ' Find returns -1 when no row matches.
+            .Position = .Find("CustomerID", "RATTC")
+        End With
+    End Sub
+
+    Private Sub chkFilterUSA_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkFilterUSA.CheckedChanged
+        With Me.CustomersBindingSource
+            If chkFilterUSA.Checked Then
+                'Set filter
+                .Filter = "Country = 'USA'"
+            Else
+                'Remove filter
+                .RemoveFilter()
+            End If
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' With this handler empty, the grid shows no error dialog for any data error, not only the
+    ''' combo lookup case.
+    ''' </summary>
+    Private Sub Order_DetailsDataGridView_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles Order_DetailsDataGridView.DataError
+        'This happens if the whole ProductsBindinSource has not yet been loaded into the combo box.
+        'Will ignore that error.
+    End Sub
+
+    Private Sub ProductsBindingSource_CurrentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ProductsBindingSource.CurrentChanged
+        ' blnLoaded stays False while the tables are filled, so the position changes raised by
+        ' filling Products do not write into the order details grid.
+        If blnLoaded Then
+            'Updates the UnitPrice and Discount when Product changes
+            Dim intProductNum As Integer
+            Dim decPrice As Decimal
+            With Me.ProductsBindingSource
+                intProductNum = .Current(0)
+                decPrice = .Current(3)
+            End With
+            With Me.Order_DetailsDataGridView
+                ' Cells(2) is the ProductID (SKU) column and Cells(4) is UnitPrice, in the grid's
+                ' designer column order, so reordering those columns moves these writes to other
+                ' fields.
+                .CurrentRow.Cells(2).Value = intProductNum
+                .CurrentRow.Cells(4).Value = decPrice
+            End With
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' ClearBeforeFill is True on every adapter, so refilling drops any unsaved edits.
+    ''' </summary>
+    Private Sub btnRefillDataSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefillDataSet.Click
+        ' This last resort button restores the clean copy of the data set and then 
+        ' forces Northwind_Load to be executed again. 
+
+        blnLoaded = False
+
+        ' Give the user hourglass feedback so that they know that some thing useful is happening
+        Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
+
+        Northwind_Load(Nothing, Nothing)
+
+        Me.Cursor = System.Windows.Forms.Cursors.Default
+    End Sub
+
+End Class
