@@ -174,14 +174,14 @@ Public Class XLinq
                 xeLineItem2, _
                 xeLineItem3))
 
-        ' Element returns the direct LineItems child. AddAfterThis makes Summary its next sibling,
+        ' Element returns the direct LineItems child. AddAfterSelf makes Summary its next sibling,
         ' so Summary becomes the last child of SalesOrder.
         xeLineItems = xeSO.Element("LineItems")
 
         ' Both totals are computed before Summary is inserted. The 48.29 repeats the Freight
         ' element, so a freight change must be made in all three places. Adding the Double literal
         ' makes OrderTotal a Double: 584.0 + 48.29 = 632.29.
-        xeLineItems.AddAfterThis(New XElement("Summary", _
+        xeLineItems.AddAfterSelf(New XElement("Summary", _
                                           New XElement("Items", SalesOrderTotal(xeSO)), _
                                           New XElement("Freight", 48.29), _
                                           New XElement("OrderTotal", SalesOrderTotal(xeSO) + 48.29)))
@@ -297,7 +297,7 @@ Public Class XLinq
 
         ' Same Summary as the expression version, so the literal-built order shows Items 584.0 and
         ' OrderTotal 632.29.
-        xeLineItems.AddAfterThis(New XElement("Summary", _
+        xeLineItems.AddAfterSelf(New XElement("Summary", _
                                           New XElement("Items", SalesOrderTotal(xeSO)), _
                                           New XElement("Freight", 48.29), _
                                           New XElement("OrderTotal", SalesOrderTotal(xeSO) + 48.29)))
