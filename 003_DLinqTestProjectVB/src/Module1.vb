@@ -71,6 +71,10 @@ Module Module1
             Console.WriteLine("Adjusted Freight: {0, 10}", c)
         Next
 
+        SimpleListOfCustomers()
+        PrimeNumbers()
+        ObjectInitializers()
+
         Console.WriteLine(vbCrLf & "Press any key to exit ...")
         ' Keeps the console window open until input arrives.
         Console.ReadLine()
