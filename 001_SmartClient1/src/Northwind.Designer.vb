@@ -428,7 +428,6 @@ Partial Class Northwind
         '
         'OrdersBindingSource
         '
-        Me.OrdersBindingSource.DataMember = "FK_Orders_Customers"
         Me.OrdersBindingSource.DataSource = Me.CustomersBindingSource
         '
         'OrdersDataGridView
@@ -448,7 +447,6 @@ Partial Class Northwind
         Me.OrdersDataGridView.Columns.Add(Me.DataGridViewTextBoxColumn12)
         Me.OrdersDataGridView.Columns.Add(Me.DataGridViewTextBoxColumn13)
         Me.OrdersDataGridView.Columns.Add(Me.DataGridViewTextBoxColumn14)
-        Me.OrdersDataGridView.DataSource = Me.OrdersBindingSource
         Me.OrdersDataGridView.Location = New System.Drawing.Point(12, 201)
         Me.OrdersDataGridView.Name = "OrdersDataGridView"
         Me.OrdersDataGridView.RowHeadersWidth = 30
@@ -591,7 +589,6 @@ Partial Class Northwind
         '
         'Order_DetailsBindingSource
         '
-        Me.Order_DetailsBindingSource.DataMember = "FK_Order_Details_Orders"
         Me.Order_DetailsBindingSource.DataSource = Me.OrdersBindingSource
         '
         'Order_DetailsDataGridView
@@ -603,7 +600,6 @@ Partial Class Northwind
         Me.Order_DetailsDataGridView.Columns.Add(Me.DataGridViewComboBoxColumn1)
         Me.Order_DetailsDataGridView.Columns.Add(Me.DataGridViewTextBoxColumn17)
         Me.Order_DetailsDataGridView.Columns.Add(Me.DataGridViewTextBoxColumn19)
-        Me.Order_DetailsDataGridView.DataSource = Me.Order_DetailsBindingSource
         Me.Order_DetailsDataGridView.Location = New System.Drawing.Point(12, 327)
         Me.Order_DetailsDataGridView.Name = "Order_DetailsDataGridView"
         Me.Order_DetailsDataGridView.RowHeadersWidth = 30
@@ -702,7 +698,6 @@ Partial Class Northwind
         'rbAsc
         '
         Me.rbAsc.AutoSize = True
-        Me.rbAsc.Checked = True
         Me.rbAsc.Location = New System.Drawing.Point(7, 10)
         Me.rbAsc.Name = "rbAsc"
         Me.rbAsc.Size = New System.Drawing.Size(38, 17)
@@ -802,6 +797,8 @@ Partial Class Northwind
         CType(Me.Order_DetailsBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.Order_DetailsDataGridView, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.ProductsBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        ' Checked once the binding sources are bound: Mono's BindingSource refuses a sort before.
+        Me.rbAsc.Checked = True
         Me.gbSortOrder.ResumeLayout(False)
         Me.gbSortOrder.PerformLayout()
         Me.ResumeLayout(False)

@@ -25,6 +25,13 @@ Public Class Northwind
             Me.Order_DetailsTableAdapter.FillByLast100Orders(Me.NorthwindDataSet.Order_Details)
             Me.OrdersTableAdapter.FillLast100Orders(Me.NorthwindDataSet.Orders)
             Me.CustomersTableAdapter.FillByLast100Orders(Me.NorthwindDataSet.Customers)
+            ' The chained sources are joined by their relations, and the grids bound to them, once the
+            ' parent rows are there: Mono's BindingSource finds a relation only through a parent row and
+            ' drops it while there is none, and Mono's grid maps its columns when it is bound.
+            Me.OrdersBindingSource.DataMember = "FK_Orders_Customers"
+            Me.Order_DetailsBindingSource.DataMember = "FK_Order_Details_Orders"
+            Me.OrdersDataGridView.DataSource = Me.OrdersBindingSource
+            Me.Order_DetailsDataGridView.DataSource = Me.Order_DetailsBindingSource
 
             blnLoaded = True
         Catch ex As System.Exception
@@ -72,6 +79,21 @@ Public Class Northwind
     Private Sub Order_DetailsDataGridView_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles Order_DetailsDataGridView.DataError
         'This happens if the whole ProductsBindinSource has not yet been loaded into the combo box.
         'Will ignore that error.
+    End Sub
+
+    ''' <summary>
+    ''' Mono's combo cells show the value itself; this shows the DisplayMember of the item that the
+    ''' value picks, the salesperson's and the product's name, as the combo columns are set up to.
+    ''' </summary>
+    Private Sub ComboColumn_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles OrdersDataGridView.CellFormatting, Order_DetailsDataGridView.CellFormatting
+        Dim column As System.Windows.Forms.DataGridViewComboBoxColumn = TryCast(sender.Columns(e.ColumnIndex), System.Windows.Forms.DataGridViewComboBoxColumn)
+        If column IsNot Nothing AndAlso Not IsDBNull(e.Value) AndAlso e.Value IsNot Nothing Then
+            Dim index As Integer = column.DataSource.Find(column.ValueMember, e.Value)
+            If index >= 0 Then
+                e.Value = column.DataSource(index)(column.DisplayMember)
+                e.FormattingApplied = True
+            End If
+        End If
     End Sub
 
     Private Sub ProductsBindingSource_CurrentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ProductsBindingSource.CurrentChanged
