@@ -9,7 +9,9 @@ Public Class Northwind
             Me.CustomersTableAdapter.Update(Me.NorthwindDataSet.Customers)
             Me.Order_DetailsBindingSource.EndEdit()
             Me.Order_DetailsTableAdapter.Update(Me.NorthwindDataSet.Order_Details)
-            Me.OrdersBindingSource.EndEdit()
+            ' A new customer has no orders. Mono's CurrencyManager keeps a position in that empty list
+            ' and fails to end an edit there, where .NET has nothing to end.
+            If Me.OrdersBindingSource.Count > 0 Then Me.OrdersBindingSource.EndEdit()
             Me.OrdersTableAdapter.Update(Me.NorthwindDataSet.Orders)
         Else
             System.Windows.Forms.MessageBox.Show(Me, "Validation errors occurred.", "Save", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Warning)
@@ -18,6 +20,10 @@ Public Class Northwind
 
     Private Sub Northwind_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
+            ' The grids are bound again once the tables are filled (below), so a refill leaves them
+            ' unbound while the lists they show are cleared and refilled.
+            Me.OrdersDataGridView.DataSource = Nothing
+            Me.Order_DetailsDataGridView.DataSource = Nothing
             ' Employees and Products are filled first because the Salesperson and ProductName
             ' combo columns look up their values there.
             Me.EmployeesTableAdapter.Fill(Me.NorthwindDataSet.Employees)
@@ -38,6 +44,16 @@ Public Class Northwind
             Dim strError As String = "Error loading the Northwind form, which probably is the result of a problem connecting to the Northwind sample database. If you're using SQL Server 2005 Express, change the NorthwindConnectionString to '.\EXPRESS'."
             MsgBox(strError, , "Northwind Form Load Error")
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Mono's BindingSource stays on the current row after Add new; as in .NET, the new row becomes
+    ''' the current one. blnLoaded keeps the rows that a fill adds from moving the position.
+    ''' </summary>
+    Private Sub CustomersBindingSource_ListChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ListChangedEventArgs) Handles CustomersBindingSource.ListChanged
+        If blnLoaded AndAlso e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded Then
+            Me.CustomersBindingSource.Position = e.NewIndex
+        End If
     End Sub
 
     Private Sub rbAsc_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbAsc.CheckedChanged
