@@ -28,6 +28,25 @@ Public Class SmartClientTests
         box.DataBindings(0).WriteValue()
     End Sub
 
+    ' What the user types into the grid's current cell.
+    Private Shared Sub Type(ByVal grid As DataGridView, ByVal text As String)
+        grid.BeginEdit(True)
+        grid.EditingControl.Text = text
+    End Sub
+
+    ' The user's pick from the current combo cell's list, which the list reports as committed.
+    Private Shared Sub Pick(ByVal grid As DataGridView, ByVal value As Object)
+        grid.BeginEdit(True)
+        Dim combo = CType(grid.EditingControl, ComboBox)
+        combo.SelectedValue = value
+        GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(combo, {EventArgs.Empty})
+    End Sub
+
+    ' A key pressed in the navigator's position box.
+    Private Shared Sub Press(ByVal box As ToolStripTextBox, ByVal key As Keys)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box.TextBox, {New KeyEventArgs(key)})
+    End Sub
+
     <Fact>
     Public Sub OpeningLoadsCustomersTheirOrdersAndTheOrderLines()
         Using frm = OpenForm()
@@ -73,10 +92,12 @@ Public Class SmartClientTests
             frm.bindingNavigatorSaveItem.PerformClick()
 
             frm.bindingNavigatorAddNewItem.PerformClick()
+            Assert.Equal("", frm.ContactNameTextBox.Text)
             Type(frm.CustomerIDTextBox, "NEWCO")
             Type(frm.CompanyNameTextBox, "New Company")
             frm.bindingNavigatorSaveItem.PerformClick()
             Assert.Equal("New Company", ReadBack("SELECT CompanyName FROM Customers WHERE CustomerID = @id", "NEWCO"))
+            Assert.Equal(DBNull.Value, ReadBack("SELECT ContactName FROM Customers WHERE CustomerID = @id", "NEWCO"))
 
             frm.CustomersBindingSource.Position = frm.CustomersBindingSource.Find("CustomerID", "NEWCO")
             frm.bindingNavigatorDeleteItem.PerformClick()
@@ -86,6 +107,106 @@ Public Class SmartClientTests
         Assert.Equal("Owner", ReadBack("SELECT ContactTitle FROM Customers WHERE CustomerID = @id", "LAKES"))
         Assert.Equal("Two Harbors", ReadBack("SELECT ShipCity FROM Orders WHERE OrderID = @id", 10258))
         Assert.Equal(55L, ReadBack("SELECT Quantity FROM [Order Details] WHERE ProductID = 2 AND OrderID = @id", 10258))
+    End Sub
+
+    <Fact>
+    Public Sub EnteringTheNewOrderRowStartsAnOrderThatSaveInserts()
+        Using frm = OpenForm()
+            frm.CustomersBindingSource.Position = frm.CustomersBindingSource.Find("CustomerID", "SOLEI")
+            Dim grid = frm.OrdersDataGridView
+            grid.CurrentCell = grid.Rows(1).Cells("OrderDate")
+            Assert.Equal("SOLEI", grid.CurrentRow.Cells("CustomerID").Value)
+            Assert.Equal(0, frm.Order_DetailsBindingSource.Count)
+            Type(grid, "1996-07-30")
+            grid.CurrentCell = grid.CurrentRow.Cells("RequiredDate")
+            frm.bindingNavigatorSaveItem.PerformClick()
+            Assert.Equal(3, grid.Rows.Count)
+            Assert.Equal(#7/30/1996#, ReadBack("SELECT OrderDate FROM Orders WHERE OrderID = @id", grid.Rows(1).Cells("OrderID").Value))
+            ' The library and the reports need every order's salesperson and dates, which this one
+            ' lacks, so it goes again.
+            frm.OrdersBindingSource.RemoveAt(1)
+            frm.bindingNavigatorSaveItem.PerformClick()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EnteringTheNewLineRowStartsALineOfTheOrderThatSaveInserts()
+        Using frm = OpenForm()
+            frm.CustomersBindingSource.Position = frm.CustomersBindingSource.Find("CustomerID", "HILLS")
+            Dim grid = frm.Order_DetailsDataGridView
+            grid.CurrentCell = grid.Rows(2).Cells("Quantity")
+            Type(grid, "5")
+            grid.CurrentCell = grid.CurrentRow.Cells("ProductName")
+            Pick(grid, 8)
+            Assert.Equal(14D, CDec(grid.CurrentRow.Cells("UnitPrice").Value))
+            grid.CurrentCell = grid.CurrentRow.Cells("Discount")
+            Type(grid, "0.05")
+            Assert.Equal(10257, grid.CurrentRow.Cells("OrderID").Value)
+            frm.bindingNavigatorSaveItem.PerformClick()
+            Assert.Equal(5L, ReadBack("SELECT Quantity FROM [Order Details] WHERE ProductID = 8 AND OrderID = @id", 10257))
+            frm.Order_DetailsBindingSource.RemoveCurrent()
+            frm.bindingNavigatorSaveItem.PerformClick()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ANewLineLeftUnchangedIsNotStored()
+        Using frm = OpenForm()
+            Dim grid = frm.Order_DetailsDataGridView
+            grid.CurrentCell = grid.Rows(2).Cells("Quantity")
+            Assert.Equal(3, frm.Order_DetailsBindingSource.Count)
+            frm.bindingNavigatorSaveItem.PerformClick()
+            Assert.Equal(2, frm.Order_DetailsBindingSource.Count)
+            Assert.Equal(3, grid.Rows.Count)
+            Assert.Equal(2L, ReadBack("SELECT COUNT(*) FROM [Order Details] WHERE OrderID = @id", 10254))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub APickedSalespersonStaysWhenTheNavigatorMovesOn()
+        Using frm = OpenForm()
+            frm.CustomersBindingSource.Position = frm.CustomersBindingSource.Find("CustomerID", "NORTH")
+            Dim grid = frm.OrdersDataGridView
+            grid.CurrentCell = grid.Rows(0).Cells("EmployeeID")
+            Pick(grid, 3)
+            frm.bindingNavigatorMoveNextItem.PerformClick()
+            Assert.Equal("PRAIR", frm.CustomerIDTextBox.Text)
+            frm.bindingNavigatorMovePreviousItem.PerformClick()
+            Assert.Equal("Chen, Mei", grid.Rows(0).Cells("EmployeeID").FormattedValue)
+            frm.bindingNavigatorSaveItem.PerformClick()
+        End Using
+        Assert.Equal(3L, ReadBack("SELECT EmployeeID FROM Orders WHERE OrderID = @id", 10253))
+    End Sub
+
+    <Fact>
+    Public Sub MovingOntoAndOffACustomerWithoutOrdersShowsEmptyGrids()
+        Using frm = OpenForm()
+            frm.bindingNavigatorMoveLastItem.PerformClick()
+            ' ZOCAL's only order, removed as the Delete key removes a selected row.
+            frm.OrdersBindingSource.RemoveAt(0)
+            frm.bindingNavigatorMovePreviousItem.PerformClick()
+            Assert.Equal("SOLEI", frm.CustomerIDTextBox.Text)
+            frm.bindingNavigatorMoveNextItem.PerformClick()
+            Assert.Equal("ZOCAL", frm.CustomerIDTextBox.Text)
+            Assert.Equal(1, frm.OrdersDataGridView.Rows.Count)
+            Assert.Equal(0, frm.Order_DetailsDataGridView.Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TypingAPositionMovesThere()
+        Using frm = OpenForm()
+            Dim box = frm.bindingNavigatorPositionItem
+            box.Text = "5"
+            Press(box, Keys.Enter)
+            Assert.Equal("MAPLE", frm.CustomerIDTextBox.Text)
+            box.Text = "8"
+            Press(box, Keys.Tab)
+            Assert.Equal("RATTC", frm.CustomerIDTextBox.Text)
+            box.Text = "x"
+            Press(box, Keys.Enter)
+            Assert.Equal("8", box.Text)
+        End Using
     End Sub
 
     <Fact>
@@ -112,9 +233,12 @@ Public Class SmartClientTests
     <Fact>
     Public Sub FilterUSAShowsOnlyUSACustomersUntilCleared()
         Using frm = OpenForm()
+            frm.btnFind.PerformClick()
             frm.chkFilterUSA.Checked = True
             Assert.Equal(4, frm.CustomersBindingSource.Count)
             Assert.All(frm.CustomersBindingSource.Cast(Of Object), Sub(c) Assert.Equal("USA", c("Country")))
+            frm.bindingNavigatorMoveNextItem.PerformClick()
+            Assert.Equal("HILLS", frm.CustomerIDTextBox.Text)
             frm.chkFilterUSA.Checked = False
             Assert.Equal(10, frm.CustomersBindingSource.Count)
         End Using

@@ -3,6 +3,15 @@ Public Class Northwind
 
     Private Sub bindingNavigatorSaveItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bindingNavigatorSaveItem.Click
         If Me.Validate Then
+            ' Mono's Validate checks nothing: the box being edited writes its text here, as .NET's
+            ' Validate has it do, and each grid ends its cell edit and the new order or line it holds.
+            If Me.ActiveControl IsNot Nothing Then
+                For Each binding As System.Windows.Forms.Binding In Me.ActiveControl.DataBindings
+                    binding.WriteValue()
+                Next
+            End If
+            EndGridEdit(Me.OrdersDataGridView)
+            EndGridEdit(Me.Order_DetailsDataGridView)
             ' EndEdit pushes pending edits from the bound controls into the rows, so Update sends
             ' them to the database.
             Me.CustomersBindingSource.EndEdit()
@@ -38,6 +47,8 @@ Public Class Northwind
             Me.Order_DetailsBindingSource.DataMember = "FK_Order_Details_Orders"
             Me.OrdersDataGridView.DataSource = Me.OrdersBindingSource
             Me.Order_DetailsDataGridView.DataSource = Me.Order_DetailsBindingSource
+            Me.OrdersCurrencyManager = Me.OrdersBindingSource.CurrencyManager
+            Me.Order_DetailsCurrencyManager = Me.Order_DetailsBindingSource.CurrencyManager
 
             blnLoaded = True
         Catch ex As System.Exception
@@ -54,6 +65,114 @@ Public Class Northwind
         If blnLoaded AndAlso e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded Then
             Me.CustomersBindingSource.Position = e.NewIndex
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Mono's BindingSource takes a new list for orders or lines while its CurrencyManager still holds
+    ''' the position in the old one; the grid then moves to that position and Mono fails there. Refresh
+    ''' moves the position into the new list first.
+    ''' </summary>
+    Private WithEvents OrdersCurrencyManager As System.Windows.Forms.CurrencyManager
+    Private WithEvents Order_DetailsCurrencyManager As System.Windows.Forms.CurrencyManager
+
+    Private Sub ChildList_MetaDataChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles OrdersCurrencyManager.MetaDataChanged, Order_DetailsCurrencyManager.MetaDataChanged
+        If sender.Position >= sender.Count Then sender.Refresh()
+    End Sub
+
+    ''' <summary>
+    ''' The lines source reads the current order while the orders take their new list, before the
+    ''' orders' position is moved into it; it waits until the orders' list is reset.
+    ''' </summary>
+    Private Sub CustomersBindingSource_CurrentItemChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CustomersBindingSource.CurrentItemChanged
+        CType(Me.Order_DetailsBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+    End Sub
+
+    Private Sub ChildList_ListChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ListChangedEventArgs) Handles OrdersBindingSource.ListChanged, Order_DetailsBindingSource.ListChanged
+        Dim grid As System.Windows.Forms.DataGridView = If(sender Is Me.OrdersBindingSource, Me.OrdersDataGridView, Me.Order_DetailsDataGridView)
+        ' Mono's DataView reports a new row as added once more when it is stored, and the grid adds a
+        ' second, empty row for it.
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded AndAlso grid.Rows.Count > sender.Count + If(grid.AllowUserToAddRows, 1, 0) Then grid.Rows.RemoveAt(sender.Count)
+        If e.ListChangedType = System.ComponentModel.ListChangedType.Reset Then
+            ' A new list holds no new row of the form's (see Grid_CellEnter).
+            grid.AllowUserToAddRows = True
+            If sender Is Me.OrdersBindingSource Then CType(Me.Order_DetailsBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Entering a grid's new row (*) starts a new order or line of the current customer or order. Mono's
+    ''' grid adds it and then cancels it again while it removes the new row; the form adds it itself,
+    ''' and takes the new row away until EndGridEdit ends the added one. Tag keeps the added row until
+    ''' the user edits it.
+    ''' </summary>
+    Private Sub Grid_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles OrdersDataGridView.CellEnter, Order_DetailsDataGridView.CellEnter
+        If sender.DataSource IsNot Nothing AndAlso e.RowIndex = sender.NewRowIndex AndAlso sender.Rows(e.RowIndex).DataBoundItem Is Nothing Then
+            sender.AllowUserToAddRows = False
+            sender.Tag = sender.DataSource.AddNew()
+            sender.CurrentCell = sender.Rows(sender.Rows.Count - 1).Cells(e.ColumnIndex)
+        End If
+    End Sub
+
+    Private Sub Grid_CellBeginEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles OrdersDataGridView.CellBeginEdit, Order_DetailsDataGridView.CellBeginEdit
+        sender.Tag = Nothing
+    End Sub
+
+    ''' <summary>
+    ''' A click on another row leaves the current one; Mono would store an added row there without the
+    ''' checks of .NET's grid, so the grid's edit is ended first.
+    ''' </summary>
+    Private Sub Grid_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles OrdersDataGridView.MouseDown, Order_DetailsDataGridView.MouseDown
+        Dim intRow As Integer = sender.HitTest(e.X, e.Y).RowIndex
+        If intRow >= 0 AndAlso intRow <> sender.CurrentCellAddress.Y Then EndGridEdit(sender)
+    End Sub
+
+    ''' <summary>
+    ''' Ends the grid's cell edit and the row it added (see Grid_CellEnter): the row is stored, or
+    ''' dropped when the user left it unchanged, as .NET's grid does, or when it lacks a required value.
+    ''' </summary>
+    Private Sub EndGridEdit(ByVal grid As Object)
+        If Not grid.EndEdit() OrElse grid.DataSource Is Nothing OrElse grid.AllowUserToAddRows Then Return
+        Try
+            If grid.Tag Is grid.DataSource.Current Then grid.DataSource.CancelEdit() Else grid.DataSource.EndEdit()
+        Catch ex As System.Data.NoNullAllowedException
+            grid.DataSource.CancelEdit()
+        End Try
+        grid.AllowUserToAddRows = True
+    End Sub
+
+    ''' <summary>
+    ''' Mono's combo cells commit the name they show, which the ID columns refuse, and stay in edit
+    ''' mode then; a pick writes the picked item's value, and the edit ends when the list closes.
+    ''' </summary>
+    Private Sub Grid_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles OrdersDataGridView.EditingControlShowing, Order_DetailsDataGridView.EditingControlShowing
+        Dim combo As System.Windows.Forms.ComboBox = TryCast(e.Control, System.Windows.Forms.ComboBox)
+        If combo IsNot Nothing Then
+            AddHandler combo.SelectionChangeCommitted, AddressOf ComboColumn_SelectionChangeCommitted
+            AddHandler combo.DropDownClosed, AddressOf ComboColumn_DropDownClosed
+        End If
+    End Sub
+
+    Private Sub ComboColumn_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs)
+        sender.EditingControlDataGridView.CurrentCell.Value = sender.SelectedValue
+        ComboColumn_DropDownClosed(sender, e)
+    End Sub
+
+    Private Sub ComboColumn_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs)
+        sender.EditingControlDataGridView.CancelEdit()
+    End Sub
+
+    ''' <summary>
+    ''' Mono's BindingNavigator does not read its position box; Enter, Tab or leaving the box moves to
+    ''' the typed position, and the box shows the position again.
+    ''' </summary>
+    Private Sub bindingNavigatorPositionItem_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles bindingNavigatorPositionItem.KeyDown
+        If e.KeyCode = System.Windows.Forms.Keys.Enter OrElse e.KeyCode = System.Windows.Forms.Keys.Tab Then bindingNavigatorPositionItem_Leave(sender, e)
+    End Sub
+
+    Private Sub bindingNavigatorPositionItem_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles bindingNavigatorPositionItem.Leave
+        Dim intPosition As Integer
+        If Integer.TryParse(Me.bindingNavigatorPositionItem.Text, intPosition) Then Me.CustomersBindingSource.Position = intPosition - 1
+        Me.bindingNavigatorPositionItem.Text = (Me.CustomersBindingSource.Position + 1).ToString
     End Sub
 
     Private Sub rbAsc_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbAsc.CheckedChanged
@@ -78,6 +197,9 @@ Public Class Northwind
 
     Private Sub chkFilterUSA_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkFilterUSA.CheckedChanged
         With Me.CustomersBindingSource
+            ' As before a sort: Mono's CurrencyManager reads its current row in the filtered list
+            ' before it moves the position into that list.
+            .Position = 0
             If chkFilterUSA.Checked Then
                 'Set filter
                 .Filter = "Country = 'USA'"
