@@ -47,6 +47,13 @@ Public Class SmartClientTests
         GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box.TextBox, {New KeyEventArgs(key)})
     End Sub
 
+    ' A key pressed in the grid or in its cell editor, handed on as Windows Forms does: to the form's
+    ' command keys and the dialog keys first, then to the control.
+    Private Shared Sub Press(ByVal target As Control, ByVal key As Keys)
+        Dim msg = Message.Create(target.Handle, &H100, New IntPtr(key), IntPtr.Zero)
+        If Not target.PreProcessMessage(msg) Then GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {New KeyEventArgs(key)})
+    End Sub
+
     <Fact>
     Public Sub OpeningLoadsCustomersTheirOrdersAndTheOrderLines()
         Using frm = OpenForm()
@@ -147,6 +154,60 @@ Public Class SmartClientTests
             frm.Order_DetailsBindingSource.RemoveCurrent()
             frm.bindingNavigatorSaveItem.PerformClick()
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub MovingOnWhileANewLineIsTypedStoresIt()
+        Using frm = OpenForm()
+            frm.CustomersBindingSource.Position = frm.CustomersBindingSource.Find("CustomerID", "HILLS")
+            Dim grid = frm.Order_DetailsDataGridView
+            grid.CurrentCell = grid.Rows(2).Cells("ProductName")
+            Pick(grid, 8)
+            grid.CurrentCell = grid.CurrentRow.Cells("Discount")
+            Type(grid, "0")
+            grid.CurrentCell = grid.CurrentRow.Cells("Quantity")
+            Type(grid, "5")
+            frm.bindingNavigatorMoveNextItem.PerformClick()
+            Assert.Equal("LAKES", frm.CustomerIDTextBox.Text)
+            frm.bindingNavigatorSaveItem.PerformClick()
+        End Using
+        Assert.Equal(5L, ReadBack("SELECT Quantity FROM [Order Details] WHERE ProductID = 8 AND OrderID = @id", 10257))
+        ReadBack("DELETE FROM [Order Details] WHERE ProductID = 8 AND OrderID = @id", 10257)
+    End Sub
+
+    <Fact>
+    Public Sub UpFromAnUnfinishedNewLineDropsItForTheLineAbove()
+        Using frm = OpenForm()
+            Dim grid = frm.Order_DetailsDataGridView
+            grid.CurrentCell = grid.Rows(2).Cells("Quantity")
+            Type(grid, "5")
+            Press(grid.EditingControl, Keys.Tab)
+            Press(grid, Keys.Up)
+            Assert.Equal(1, grid.CurrentCellAddress.Y)
+            Assert.Equal(2, frm.Order_DetailsBindingSource.Count)
+            Assert.Equal(3, grid.Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TabOrEnterFromTheLastCellEndsTheNewLineAndTheNextOneFollows()
+        Using frm = OpenForm()
+            frm.CustomersBindingSource.Position = frm.CustomersBindingSource.Find("CustomerID", "GREAT")
+            Dim grid = frm.Order_DetailsDataGridView
+            For Each key In {Keys.Tab, Keys.Enter}
+                grid.CurrentCell = grid.Rows(grid.Rows.Count - 1).Cells("Quantity")
+                Type(grid, "5")
+                grid.CurrentCell = grid.CurrentRow.Cells("ProductName")
+                Pick(grid, If(key = Keys.Tab, 2, 7))
+                grid.CurrentCell = grid.CurrentRow.Cells("Discount")
+                Type(grid, "0")
+                Press(grid.EditingControl, key)
+                Assert.True(grid.AllowUserToAddRows)
+            Next
+            frm.bindingNavigatorSaveItem.PerformClick()
+        End Using
+        Assert.Equal(4L, ReadBack("SELECT COUNT(*) FROM [Order Details] WHERE OrderID = @id", 10252))
+        ReadBack("DELETE FROM [Order Details] WHERE ProductID IN (2, 7) AND OrderID = @id", 10252)
     End Sub
 
     <Fact>

@@ -80,10 +80,14 @@ Public Class Northwind
     End Sub
 
     ''' <summary>
-    ''' The lines source reads the current order while the orders take their new list, before the
-    ''' orders' position is moved into it; it waits until the orders' list is reset.
+    ''' The grids end the order or line being typed, as a click on another row does, before they
+    ''' show the next customer's. The lines source reads the current order while the orders take
+    ''' their new list, before the orders' position is moved into it; it waits until the orders'
+    ''' list is reset.
     ''' </summary>
     Private Sub CustomersBindingSource_CurrentItemChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CustomersBindingSource.CurrentItemChanged
+        EndGridEdit(Me.Order_DetailsDataGridView)
+        EndGridEdit(Me.OrdersDataGridView)
         CType(Me.Order_DetailsBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
     End Sub
 
@@ -127,14 +131,33 @@ Public Class Northwind
     End Sub
 
     ''' <summary>
+    ''' Keys that leave a grid's added row, Up and Page Up, and Tab or Enter from its last cell, end it
+    ''' first, as a click on another row does: Mono's grid would store it unchecked, or keep the user in
+    ''' it with no new row under it. When it is dropped, the user is on the row above it already.
+    ''' </summary>
+    Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
+        Dim grid As Object = System.Windows.Forms.Control.FromHandle(msg.HWnd)
+        If TypeOf grid Is System.Windows.Forms.DataGridViewTextBoxEditingControl Then grid = grid.EditingControlDataGridView
+        If TypeOf grid Is System.Windows.Forms.DataGridView AndAlso Not grid.AllowUserToAddRows AndAlso (keyData = System.Windows.Forms.Keys.Up OrElse keyData = System.Windows.Forms.Keys.PageUp OrElse ((keyData = System.Windows.Forms.Keys.Tab OrElse keyData = System.Windows.Forms.Keys.Enter) AndAlso grid.CurrentCellAddress.X = grid.Columns.Count - 1)) Then
+            Dim intRow As Integer = grid.CurrentCellAddress.Y
+            EndGridEdit(grid)
+            If grid.CurrentCellAddress.Y < intRow Then Return True
+        End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
+    End Function
+
+    ''' <summary>
     ''' Ends the grid's cell edit and the row it added (see Grid_CellEnter): the row is stored, or
-    ''' dropped when the user left it unchanged, as .NET's grid does, or when it lacks a required value.
+    ''' dropped when the user left it unchanged, as .NET's grid does, or when the table refuses it (a
+    ''' required value missing, a product twice in one order).
     ''' </summary>
     Private Sub EndGridEdit(ByVal grid As Object)
+        ' Mono loses the keyboard focus when it hides a focused editing control; the grid takes it first.
+        If grid.ContainsFocus Then grid.Focus()
         If Not grid.EndEdit() OrElse grid.DataSource Is Nothing OrElse grid.AllowUserToAddRows Then Return
         Try
             If grid.Tag Is grid.DataSource.Current Then grid.DataSource.CancelEdit() Else grid.DataSource.EndEdit()
-        Catch ex As System.Data.NoNullAllowedException
+        Catch ex As System.Data.DataException
             grid.DataSource.CancelEdit()
         End Try
         grid.AllowUserToAddRows = True
