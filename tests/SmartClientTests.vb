@@ -42,13 +42,8 @@ Public Class SmartClientTests
         GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(combo, {EventArgs.Empty})
     End Sub
 
-    ' A key pressed in the navigator's position box.
-    Private Shared Sub Press(ByVal box As ToolStripTextBox, ByVal key As Keys)
-        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box.TextBox, {New KeyEventArgs(key)})
-    End Sub
-
-    ' A key pressed in the grid or in its cell editor, handed on as Windows Forms does: to the form's
-    ' command keys and the dialog keys first, then to the control.
+    ' A key pressed in a grid, its cell editor or the navigator's position box, handed on as Windows
+    ' Forms does: to the form's command keys and the dialog keys first, then to the control.
     Private Shared Sub Press(ByVal target As Control, ByVal key As Keys)
         Dim msg = Message.Create(target.Handle, &H100, New IntPtr(key), IntPtr.Zero)
         If Not target.PreProcessMessage(msg) Then GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {New KeyEventArgs(key)})
@@ -259,13 +254,13 @@ Public Class SmartClientTests
         Using frm = OpenForm()
             Dim box = frm.bindingNavigatorPositionItem
             box.Text = "5"
-            Press(box, Keys.Enter)
+            Press(box.TextBox, Keys.Enter)
             Assert.Equal("MAPLE", frm.CustomerIDTextBox.Text)
             box.Text = "8"
-            Press(box, Keys.Tab)
+            Press(box.TextBox, Keys.Tab)
             Assert.Equal("RATTC", frm.CustomerIDTextBox.Text)
             box.Text = "x"
-            Press(box, Keys.Enter)
+            Press(box.TextBox, Keys.Enter)
             Assert.Equal("8", box.Text)
         End Using
     End Sub
