@@ -111,6 +111,26 @@ Public Class SmartClientTests
         Assert.Equal(55L, ReadBack("SELECT Quantity FROM [Order Details] WHERE ProductID = 2 AND OrderID = @id", 10258))
     End Sub
 
+    ' Text typed in a focused customer box, not yet left, then a navigator item clicked.
+    <Fact>
+    Public Sub TextTypedInACustomerBoxStaysWithItsCustomerWhenTheNavigatorMovesOrAdds()
+        Using frm = OpenForm()
+            frm.ActiveControl = frm.ContactNameTextBox
+            frm.ContactNameTextBox.Text = "Edited Name"
+            frm.bindingNavigatorMoveNextItem.PerformClick()
+            Assert.Equal("Dale Harmon", frm.ContactNameTextBox.Text)
+            frm.bindingNavigatorMovePreviousItem.PerformClick()
+            Assert.Equal("Edited Name", frm.CustomersBindingSource.Current("ContactName"))
+
+            frm.bindingNavigatorAddNewItem.PerformClick()
+            Type(frm.CustomerIDTextBox, "CEOAB")
+            frm.ActiveControl = frm.CompanyNameTextBox
+            frm.CompanyNameTextBox.Text = "Test Co"
+            frm.bindingNavigatorMovePreviousItem.PerformClick()
+            Assert.Equal("Test Co", frm.CustomersBindingSource(frm.CustomersBindingSource.Find("CustomerID", "CEOAB"))("CompanyName"))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub EnteringTheNewOrderRowStartsAnOrderThatSaveInserts()
         Using frm = OpenForm()

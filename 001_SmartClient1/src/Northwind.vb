@@ -5,11 +5,7 @@ Public Class Northwind
         If Me.Validate Then
             ' Mono's Validate checks nothing: the box being edited writes its text here, as .NET's
             ' Validate has it do, and each grid ends its cell edit and the new order or line it holds.
-            If Me.ActiveControl IsNot Nothing Then
-                For Each binding As System.Windows.Forms.Binding In Me.ActiveControl.DataBindings
-                    binding.WriteValue()
-                Next
-            End If
+            WriteActiveControl(sender, e)
             EndGridEdit(Me.OrdersDataGridView)
             EndGridEdit(Me.Order_DetailsDataGridView)
             ' EndEdit pushes pending edits from the bound controls into the rows, so Update sends
@@ -24,6 +20,19 @@ Public Class Northwind
             Me.OrdersTableAdapter.Update(Me.NorthwindDataSet.Orders)
         Else
             System.Windows.Forms.MessageBox.Show(Me, "Validation errors occurred.", "Save", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Warning)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The box being edited writes its text to the customer it was typed for before the navigator
+    ''' moves or adds a customer, as .NET's CurrencyManager has it do; Mono's binding writes only when
+    ''' the box is left. The form's handlers run before the BindingNavigator's own.
+    ''' </summary>
+    Private Sub WriteActiveControl(ByVal sender As Object, ByVal e As System.EventArgs) Handles bindingNavigatorMoveFirstItem.Click, bindingNavigatorMovePreviousItem.Click, bindingNavigatorMoveNextItem.Click, bindingNavigatorMoveLastItem.Click, bindingNavigatorAddNewItem.Click
+        If Me.ActiveControl IsNot Nothing Then
+            For Each binding As System.Windows.Forms.Binding In Me.ActiveControl.DataBindings
+                binding.WriteValue()
+            Next
         End If
     End Sub
 
