@@ -13,7 +13,7 @@ Public Class SmartClientTests
         Return frm
     End Function
 
-    Private Shared Function ReadBack(ByVal sql As String, ByVal id As Object) As Object
+    Friend Shared Function ReadBack(ByVal sql As String, ByVal id As Object) As Object
         Using conn As New SqlConnection(SmartClient1.My.MySettings.Default.NorthwindConnectionString)
             Using cmd As New SqlCommand(sql, conn)
                 cmd.Parameters.AddWithValue("@id", id)
@@ -131,8 +131,12 @@ Public Class SmartClientTests
         End Using
     End Sub
 
+    ' A new order with a line, after an order added and deleted elsewhere: the database gives the
+    ' new order a later OrderID than the form does.
     <Fact>
-    Public Sub EnteringTheNewOrderRowStartsAnOrderThatSaveInserts()
+    Public Sub EnteringTheNewOrderRowStartsAnOrderThatSaveInsertsBeforeItsLines()
+        ReadBack("INSERT INTO Orders (CustomerID) VALUES (@id)", "SOLEI")
+        ReadBack("DELETE FROM Orders WHERE OrderDate IS NULL AND CustomerID = @id", "SOLEI")
         Using frm = OpenForm()
             frm.CustomersBindingSource.Position = frm.CustomersBindingSource.Find("CustomerID", "SOLEI")
             Dim grid = frm.OrdersDataGridView
@@ -141,13 +145,37 @@ Public Class SmartClientTests
             Assert.Equal(0, frm.Order_DetailsBindingSource.Count)
             Type(grid, "1996-07-30")
             grid.CurrentCell = grid.CurrentRow.Cells("RequiredDate")
+            Dim lines = frm.Order_DetailsDataGridView
+            lines.CurrentCell = lines.Rows(0).Cells("Quantity")
+            Type(lines, "5")
+            lines.CurrentCell = lines.CurrentRow.Cells("ProductName")
+            Pick(lines, 8)
+            lines.CurrentCell = lines.CurrentRow.Cells("Discount")
+            Type(lines, "0")
+            Press(lines.EditingControl, Keys.Tab)
             frm.bindingNavigatorSaveItem.PerformClick()
             Assert.Equal(3, grid.Rows.Count)
-            Assert.Equal(#7/30/1996#, ReadBack("SELECT OrderDate FROM Orders WHERE OrderID = @id", grid.Rows(1).Cells("OrderID").Value))
+            Dim orderID = grid.Rows(1).Cells("OrderID").Value
+            Assert.Equal(#7/30/1996#, ReadBack("SELECT OrderDate FROM Orders WHERE OrderID = @id", orderID))
+            Assert.Equal(5L, ReadBack("SELECT Quantity FROM [Order Details] WHERE ProductID = 8 AND OrderID = @id", orderID))
             ' The library and the reports need every order's salesperson and dates, which this one
             ' lacks, so it goes again.
+            frm.Order_DetailsBindingSource.RemoveAt(0)
             frm.OrdersBindingSource.RemoveAt(1)
             frm.bindingNavigatorSaveItem.PerformClick()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ANorthwindDataSetReadBackFromItsSerializedFormHasItsTypedTablesAndRows()
+        Dim data As New NorthwindDataSet
+        data.Customers.Rows.Add("CEOAD", "Test Co")
+        Dim formatter As New Runtime.Serialization.Formatters.Binary.BinaryFormatter
+        Using stream As New IO.MemoryStream
+            formatter.Serialize(stream, data)
+            stream.Position = 0
+            Dim copy = CType(formatter.Deserialize(stream), NorthwindDataSet)
+            Assert.Equal("Test Co", copy.Customers(0).CompanyName)
         End Using
     End Sub
 

@@ -13,11 +13,17 @@ Public Class Northwind
             Me.CustomersBindingSource.EndEdit()
             Me.CustomersTableAdapter.Update(Me.NorthwindDataSet.Customers)
             Me.Order_DetailsBindingSource.EndEdit()
-            Me.Order_DetailsTableAdapter.Update(Me.NorthwindDataSet.Order_Details)
+            ' Lines are deleted before their orders, and inserted after them: an order must exist for
+            ' its lines.
+            Me.Order_DetailsTableAdapter.Update(Me.NorthwindDataSet.Order_Details.Select("", "", System.Data.DataViewRowState.Deleted))
             ' A new customer has no orders. Mono's CurrencyManager keeps a position in that empty list
             ' and fails to end an edit there, where .NET has nothing to end.
             If Me.OrdersBindingSource.Count > 0 Then Me.OrdersBindingSource.EndEdit()
             Me.OrdersTableAdapter.Update(Me.NorthwindDataSet.Orders)
+            ' The lines source reads the lines again, under the OrderID a new order was given.
+            CType(Me.Order_DetailsBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+            CType(Me.Order_DetailsBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+            Me.Order_DetailsTableAdapter.Update(Me.NorthwindDataSet.Order_Details)
         Else
             System.Windows.Forms.MessageBox.Show(Me, "Validation errors occurred.", "Save", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Warning)
         End If
@@ -32,6 +38,18 @@ Public Class Northwind
         If Me.ActiveControl IsNot Nothing Then
             For Each binding As System.Windows.Forms.Binding In Me.ActiveControl.DataBindings
                 binding.WriteValue()
+            Next
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The database gives a new order its OrderID when Save inserts it, and the order's lines take it
+    ''' too before they are inserted.
+    ''' </summary>
+    Private Sub Orders_ColumnChanging(ByVal sender As Object, ByVal e As System.Data.DataColumnChangeEventArgs) Handles NorthwindDataSet.Orders.ColumnChanging
+        If e.Column.ColumnName = "OrderID" AndAlso Not e.ProposedValue.Equals(e.Row("OrderID")) Then
+            For Each line As System.Data.DataRow In e.Row.GetChildRows("FK_Order_Details_Orders")
+                line("OrderID") = e.ProposedValue
             Next
         End If
     End Sub

@@ -55,7 +55,7 @@ Public Class NorthwindDataSet
     
     <System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Protected Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-        MyBase.New(info, context)
+        MyBase.New(info, context, False)
         ' Binary payloads already carry the tables and columns, which the base constructor
         ' restores. So only this object's table and relation fields are rebound here.
         ' InitVars(False) skips the per-table pass and leaves each table's column fields as they
