@@ -11,10 +11,17 @@ Public Class LinqTests
         nw.Orders = New List(Of Northwind.Order)
         nw.Items = New List(Of Northwind.Item)
         nw.Products = New List(Of Northwind.Product)
-        nw.GetCustomers()
-        nw.GetOrders()
-        nw.GetItems()
-        nw.GetProducts()
+        Dim orderWithoutRequiredDateAndFreight = DLinqTests.AddOrderWithoutRequiredDateAndFreight()
+        AddHandler System.Windows.Forms.Application.Idle, AddressOf DLinqTests.CloseMessageBoxes
+        Try
+            nw.GetCustomers()
+            nw.GetOrders()
+            nw.GetItems()
+            nw.GetProducts()
+        Finally
+            RemoveHandler System.Windows.Forms.Application.Idle, AddressOf DLinqTests.CloseMessageBoxes
+            SmartClientTests.ReadBack("DELETE FROM Orders WHERE OrderID = @id", orderWithoutRequiredDateAndFreight)
+        End Try
 
         Dim customer = nw.Customers.Single(Function(c) c.CustomerID = "BERGE")
         Assert.Equal("Bergen Delikatesser", customer.CompanyName)
@@ -28,6 +35,9 @@ Public Class LinqTests
         Assert.Equal(2, order.ShipVia)
         Assert.Equal(13.97D, order.Freight.Value)
         Assert.Equal("Canada", order.ShipCountry)
+        Dim copy = nw.Orders.Single(Function(o) o.OrderID = orderWithoutRequiredDateAndFreight)
+        Assert.Null(copy.RequiredDate)
+        Assert.Null(copy.Freight)
 
         Dim item = nw.Items.Single(Function(i) i.OrderID = 10250 AndAlso i.ProductID = 3)
         Assert.Equal(24D, item.UnitPrice)

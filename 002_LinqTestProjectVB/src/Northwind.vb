@@ -168,7 +168,11 @@ Public Class Northwind
                                 Case 3
                                     orderTemp.OrderDate = i(k)
                                 Case 4
-                                    orderTemp.RequiredDate = i(k)
+                                    If IsDBNull(i(k)) Then
+                                        orderTemp.RequiredDate = Nothing
+                                    Else
+                                        orderTemp.RequiredDate = i(k)
+                                    End If
                                 Case 5
                                     ' DBNull cannot convert to Date?, so an order with no shipped
                                     ' date needs this check to get Nothing.
@@ -180,7 +184,11 @@ Public Class Northwind
                                 Case 6
                                     orderTemp.ShipVia = i(k)
                                 Case 7
-                                    orderTemp.Freight = i(k)
+                                    If IsDBNull(i(k)) Then
+                                        orderTemp.Freight = Nothing
+                                    Else
+                                        orderTemp.Freight = i(k)
+                                    End If
                                 Case 8
                                     orderTemp.ShipCountry = i(k).ToString
                             End Select

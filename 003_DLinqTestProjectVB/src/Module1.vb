@@ -245,7 +245,11 @@ Module Module1
                                 Case 3
                                     objOrder.OrderDate = objItems(fld)
                                 Case 4
-                                    objOrder.RequiredDate = CDate(objItems(fld))
+                                    If IsDBNull(objItems(fld)) Then
+                                        objOrder.RequiredDate = Nothing
+                                    Else
+                                        objOrder.RequiredDate = CDate(objItems(fld))
+                                    End If
                                 Case 5
                                     ' ShippedDate is NULL for orders not yet shipped, and CDate
                                     ' cannot convert DBNull, so the null case is mapped to an
@@ -258,7 +262,11 @@ Module Module1
                                 Case 6
                                     objOrder.ShipVia = objItems(fld)
                                 Case 7
-                                    objOrder.Freight = CDec(objItems(fld))
+                                    If IsDBNull(objItems(fld)) Then
+                                        objOrder.Freight = Nothing
+                                    Else
+                                        objOrder.Freight = CDec(objItems(fld))
+                                    End If
                                 Case 8
                                     objOrder.ShipCountry = objItems(fld).ToString
 
@@ -416,7 +424,7 @@ Module Module1
     Public Sub PrimeNumbers()
         ' From VBTeam
 
-        Dim PrimeNumArray() As Integer = {2, 3, 5, 7, 9, 11, 13}
+        Dim PrimeNumArray() As Integer = {2, 3, 5, 7, 11, 13}
 
         Dim PrimeNumGreaterThanFive = From p In PrimeNumArray _
          Where p > 5 _
