@@ -1,4 +1,4 @@
-Imports System.Query
+Imports System.Linq
 Imports System.Data.SqlClient
 
 Module Module1

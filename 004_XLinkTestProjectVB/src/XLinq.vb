@@ -1,4 +1,4 @@
-Imports System.Xml.XLinq
+Imports System.Xml.Linq
 
 ''' <summary>
 ''' Form that builds one sample sales order three ways and writes the XML into txtXML.
