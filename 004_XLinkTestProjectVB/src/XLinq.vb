@@ -27,16 +27,14 @@ Public Class XLinq
     ''' Builds the order as a full XDocument with prolog nodes and no Summary.
     ''' </summary>
     Private Sub SalesOrderDocument()
-        Dim xeSalesOrder As XElement
+        Dim xeBillTo As XElement
         Dim xeLineItem1 As XElement
         Dim xeLineItem2 As XElement
         Dim xeLineItem3 As XElement
         Dim xeShipTo As XElement
         Dim xdSalesOrder As XDocument
 
-        ' This variable holds the BillTo element, not the order. The SalesOrder root is built
-        ' further down.
-        xeSalesOrder = New XElement("BillTo", _
+        xeBillTo = New XElement("BillTo", _
             New XAttribute("CustomerID", "RATTC"), _
             New XElement("CompanyName", "Rattlesnake Canyon Grocery"), _
             New XElement("ContactName", "Paula Wilson"), _
@@ -90,7 +88,7 @@ Public Class XLinq
                 New XAttribute("OrderID", 10262), _
                 New XAttribute("EmployeeID", 8), _
                 New XAttribute("ShipVia", 3), _
-                xeSalesOrder, _
+                xeBillTo, _
                 New XElement("OrderDate", "1996-7-22"), _
                 New XElement("RequiredDate", "1996-8-19"), _
                 New XElement("ShipDate", "1996-7-25"), _
@@ -109,7 +107,7 @@ Public Class XLinq
     ''' item, freight and order totals.
     ''' </summary>
     Private Sub SalesOrderExpression()
-        Dim xeSalesOrder As XElement
+        Dim xeBillTo As XElement
         Dim xeLineItem1 As XElement
         Dim xeLineItem2 As XElement
         Dim xeLineItem3 As XElement
@@ -117,7 +115,7 @@ Public Class XLinq
         Dim xeSO As XElement
         Dim xeLineItems As XElement
 
-        xeSalesOrder = New XElement("BillTo", _
+        xeBillTo = New XElement("BillTo", _
             New XAttribute("CustomerID", "RATTC"), _
             New XElement("CompanyName", "Rattlesnake Canyon Grocery"), _
             New XElement("ContactName", "Paula Wilson"), _
@@ -163,7 +161,7 @@ Public Class XLinq
             New XAttribute("OrderID", 10262), _
             New XAttribute("EmployeeID", 8), _
             New XAttribute("ShipVia", 3), _
-            xeSalesOrder, _
+            xeBillTo, _
             New XElement("OrderDate", "1996-7-22"), _
             New XElement("RequiredDate", "1996-8-19"), _
             New XElement("ShipDate", "1996-7-25"), _
@@ -221,7 +219,7 @@ Public Class XLinq
     ''' 17 rather than the constructor's formatting of 17.0.
     ''' </summary>
     Private Sub SalesOrderLiteral()
-        Dim xeSalesOrder As XElement
+        Dim xeBillTo As XElement
         Dim xeLineItem1 As XElement
         Dim xeLineItem2 As XElement
         Dim xeLineItem3 As XElement
@@ -229,7 +227,7 @@ Public Class XLinq
         Dim xeSO As XElement
         Dim xeLineItems As XElement
 
-        xeSalesOrder = _
+        xeBillTo = _
             <BillTo CustomerID="RATTC">
                 <CompanyName>Rattlesnake Canyon Grocery</CompanyName>
                 <ContactName>Paula Wilson</ContactName>
@@ -280,7 +278,7 @@ Public Class XLinq
         ' Each <%= %> inserts an element built above, in place, among the literal children.
         xeSO = _
             <SalesOrder OrderID="10262" EmployeeID="8" ShipVia="3">
-                <%= xeSalesOrder %>
+                <%= xeBillTo %>
                 <OrderDate>1996-7-22</OrderDate>
                 <RequiredDate>1996-8-19</RequiredDate>
                 <ShipDate>1996-7-25</ShipDate>
