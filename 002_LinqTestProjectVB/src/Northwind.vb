@@ -141,11 +141,11 @@ Public Class Northwind
         Dim connNorthwind As New SqlConnection(strConn)
         ' The explicit column list fixes the ordinals used below, whatever the table's own column
         ' order.
-        Dim cmdCustomers As New SqlCommand("SELECT OrderID, CustomerID, EmployeeID, OrderDate, RequiredDate, ShippedDate, ShipVia, Freight, ShipCountry FROM Orders", connNorthwind)
+        Dim cmdOrders As New SqlCommand("SELECT OrderID, CustomerID, EmployeeID, OrderDate, RequiredDate, ShippedDate, ShipVia, Freight, ShipCountry FROM Orders", connNorthwind)
 
         Try
             connNorthwind.Open()
-            Dim dr As SqlDataReader = cmdCustomers.ExecuteReader()
+            Dim dr As SqlDataReader = cmdOrders.ExecuteReader()
 
             With dr
                 If .HasRows Then
@@ -203,7 +203,7 @@ Public Class Northwind
         Finally
             connNorthwind.Close()
             connNorthwind.Dispose()
-            cmdCustomers.Dispose()
+            cmdOrders.Dispose()
         End Try
     End Sub
 
@@ -211,11 +211,11 @@ Public Class Northwind
         Dim connNorthwind As New SqlConnection(strConn)
         ' Ordinals 0 to 4 assume the first five columns are order, product, unit price, quantity
         ' and discount, in that order.
-        Dim cmdCustomers As New SqlCommand("SELECT * FROM [Order Items]", connNorthwind)
+        Dim cmdItems As New SqlCommand("SELECT * FROM [Order Items]", connNorthwind)
 
         Try
             connNorthwind.Open()
-            Dim dr As SqlDataReader = cmdCustomers.ExecuteReader
+            Dim dr As SqlDataReader = cmdItems.ExecuteReader
 
             With dr
                 If .HasRows Then
@@ -250,7 +250,7 @@ Public Class Northwind
         Finally
             connNorthwind.Close()
             connNorthwind.Dispose()
-            cmdCustomers.Dispose()
+            cmdItems.Dispose()
         End Try
     End Sub
 
@@ -258,11 +258,11 @@ Public Class Northwind
         Dim connNorthwind As New SqlConnection(strConn)
         ' Ordinals 0 to 9 assume the Products columns appear in the same order as the Product
         ' fields.
-        Dim cmdCustomers As New SqlCommand("SELECT * FROM Products", connNorthwind)
+        Dim cmdProducts As New SqlCommand("SELECT * FROM Products", connNorthwind)
 
         Try
             connNorthwind.Open()
-            Dim dr As SqlDataReader = cmdCustomers.ExecuteReader
+            Dim dr As SqlDataReader = cmdProducts.ExecuteReader
 
             With dr
                 If .HasRows Then
@@ -305,7 +305,7 @@ Public Class Northwind
         Finally
             connNorthwind.Close()
             connNorthwind.Dispose()
-            cmdCustomers.Dispose()
+            cmdProducts.Dispose()
         End Try
     End Sub
 #End Region

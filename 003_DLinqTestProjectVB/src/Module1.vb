@@ -111,18 +111,18 @@ Module Module1
     Public Sub GetCustomers()
 
         Dim dbConn As SqlConnection
-        Dim dbadpt As SqlCommand
+        Dim dbCmd As SqlCommand
         Dim drd As SqlDataReader
 
         dbConn = New SqlConnection(strConn)
-        dbadpt = New SqlCommand("SELECT * FROM Customers", dbConn)
+        dbCmd = New SqlCommand("SELECT * FROM Customers", dbConn)
 
         Try
 
             Dim objItems() As Object
 
             dbConn.Open()
-            drd = dbadpt.ExecuteReader()
+            drd = dbCmd.ExecuteReader()
 
             With drd
 
@@ -196,7 +196,7 @@ Module Module1
             ' to release, on success or error.
             dbConn.Close()
             dbConn.Dispose()
-            dbadpt.Dispose()
+            dbCmd.Dispose()
 
         End Try
 
@@ -205,11 +205,11 @@ Module Module1
     Public Sub GetOrders()
 
         Dim dbConn As SqlConnection
-        Dim dbadpt As SqlCommand
+        Dim dbCmd As SqlCommand
         Dim drd As SqlDataReader
 
         dbConn = New SqlConnection(strConn)
-        dbadpt = New SqlCommand("SELECT OrderID, CustomerID, EmployeeID, OrderDate, RequiredDate, ShippedDate, ShipVia" & _
+        dbCmd = New SqlCommand("SELECT OrderID, CustomerID, EmployeeID, OrderDate, RequiredDate, ShippedDate, ShipVia" & _
                                 ", Freight, ShipCountry" & _
                                 " FROM Orders", dbConn)
 
@@ -218,7 +218,7 @@ Module Module1
             Dim objItems() As Object
 
             dbConn.Open()
-            drd = dbadpt.ExecuteReader()
+            drd = dbCmd.ExecuteReader()
 
             With drd
 
@@ -293,7 +293,7 @@ Module Module1
 
             dbConn.Close()
             dbConn.Dispose()
-            dbadpt.Dispose()
+            dbCmd.Dispose()
 
         End Try
 
@@ -302,18 +302,18 @@ Module Module1
     Public Sub GetProducts()
 
         Dim dbConn As SqlConnection
-        Dim dbadpt As SqlCommand
+        Dim dbCmd As SqlCommand
         Dim drd As SqlDataReader
 
         dbConn = New SqlConnection(strConn)
-        dbadpt = New SqlCommand("SELECT * FROM Products", dbConn)
+        dbCmd = New SqlCommand("SELECT * FROM Products", dbConn)
 
         Try
 
             Dim objItems() As Object
 
             dbConn.Open()
-            drd = dbadpt.ExecuteReader()
+            drd = dbCmd.ExecuteReader()
 
             With drd
 
@@ -375,7 +375,7 @@ Module Module1
 
             dbConn.Close()
             dbConn.Dispose()
-            dbadpt.Dispose()
+            dbCmd.Dispose()
 
         End Try
 
