@@ -1427,8 +1427,8 @@ Public Class NorthwindDataSet
             Me.columnShipCountry = New System.Data.DataColumn("ShipCountry", GetType(String), Nothing, System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShipCountry)
             Me.Constraints.Add(New System.Data.UniqueConstraint("Constraint1", New System.Data.DataColumn() {Me.columnOrderID}, true))
-            ' With the default seed 0 and step 1, the first three orders added get OrderID 0, 1
-            ' and 2. ReadOnly keeps a value from being edited once it is assigned.
+            ' With step 1, an order added gets the next number above the largest OrderID in the
+            ' table. ReadOnly keeps a value from being edited once it is assigned.
             Me.columnOrderID.AutoIncrement = true
             Me.columnOrderID.AllowDBNull = false
             Me.columnOrderID.ReadOnly = true
@@ -1940,8 +1940,8 @@ Public Class NorthwindDataSet
             Me.columnDiscontinued = New System.Data.DataColumn("Discontinued", GetType(Boolean), Nothing, System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnDiscontinued)
             Me.Constraints.Add(New System.Data.UniqueConstraint("Constraint1", New System.Data.DataColumn() {Me.columnProductID}, true))
-            ' ProductID is numbered like OrderID: with the default seed 0 and step 1, new products
-            ' get 0, 1, 2 and so on.
+            ' ProductID is numbered like OrderID: a new product gets the next number above the
+            ' largest ProductID in the table.
             Me.columnProductID.AutoIncrement = true
             Me.columnProductID.AllowDBNull = false
             Me.columnProductID.ReadOnly = true
